@@ -1,0 +1,118 @@
+Imports System.IO
+Imports System.Text
+Public Class Form1
+    Public Sub New()
+        ' この呼び出しは、Windows フォーム デザイナで必要です。
+        InitializeComponent()
+        'ファイルの読み込みと閉じる
+        Dim fs As New StreamReader("vbdou.ini", System.Text.Encoding.GetEncoding("shift_jis"))
+        Dim yomi As String
+        yomi = fs.ReadToEnd
+        fs.Close()
+        'ファイルを分析
+        Dim foldtemp() = yomi.Split(";")
+        ' Fields are read by position in the order Dispose writes them; a value holding ";" or "="
+        ' shifts or cuts them.
+        Dim foldtemp2() = foldtemp(0).Split("=")
+        Dim kakutemp() = foldtemp(1).Split("=")
+        Dim f1toptemp() = foldtemp(2).Split("=")
+        Dim f1lefttemp() = foldtemp(3).Split("=")
+        Dim heighttemp() = foldtemp(4).Split("=")
+        Dim widthtemp() = foldtemp(5).Split("=")
+        'デフォルトの位置を設置
+        Label1.Text = foldtemp2(1)
+        TextBox1.Text = kakutemp(1)
+        TextBox2.Text = heighttemp(1)
+        TextBox3.Text = widthtemp(1)
+        ' Manual is needed or the default start position replaces Top and Left when the form is
+        ' shown.
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Top = Integer.Parse(f1toptemp(1))
+        Me.Left = Integer.Parse(f1lefttemp(1))
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim destination As New FolderBrowserDialog
+        destination.Description = "動画フォルダの選択"
+        destination.RootFolder = System.Environment.SpecialFolder.MyComputer
+        destination.SelectedPath = Label1.Text
+        destination.ShowNewFolderButton = False
+
+        Dim result As DialogResult = destination.ShowDialog
+        If result = System.Windows.Forms.DialogResult.OK Then
+            Label1.Text = destination.SelectedPath
+        End If
+        destination.Dispose()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        'Asxファイルの書き込みと閉じる
+        Dim fs As New StreamWriter("vbdou.asx", False, System.Text.Encoding.GetEncoding("shift-jis"))
+        Dim s As String
+        s = "<Asx Version = ""3.0"">" + vbLf
+        fs.Write(s)
+        ' Parsed as (Length = 3) = False, so a three-character path such as a drive root is not
+        ' scanned and the playlist stays empty.
+        If Label1.Text.Length = 3 = False Then
+            For Each temp In TextBox1.Text.Split(",")
+                Try
+                    ' GetFiles builds the whole list before looping, so an error in any subfolder
+                    ' drops every file of this extension; the Catch lets the next extension run.
+                    For Each file As String In System.IO.Directory.GetFiles(Label1.Text, "*." & temp, System.IO.SearchOption.AllDirectories)
+                        s = "<entry>"
+                        fs.Write(s)
+                        s = "<Ref href = """ & file & """/>"
+                        fs.Write(s)
+                        s = "</entry>" & vbLf
+                        fs.Write(s)
+                    Next
+                Catch ex As Exception
+
+                End Try
+            Next
+
+        End If
+        s = "</Asx>" & vbLf
+        fs.Write(s)
+        fs.Close()
+        'htmlファイルの書き込みと閉じる
+        Dim fs2 As New StreamWriter("vbdou.html", False, System.Text.Encoding.GetEncoding("shift_jis"))
+        Dim s2 As String
+        s2 = "<html>"
+        fs2.Write(s2)
+        s2 = "<embed src=""vbdou.asx"" type=""application/x-mplayer2"" width=""100%"" height=""100%"" volume=""50"" autostart=""true"" showstatusbar = ""true"">"
+        fs2.Write(s2)
+        s2 = "</html>"
+        fs2.Write(s2)
+        fs2.Close()
+        'Form2の読み込みと閉じる
+        Dim fs3 As New StreamReader("vbdou2.ini", System.Text.Encoding.GetEncoding("shift_jis"))
+        Dim yomi As String
+        yomi = fs3.ReadToEnd
+        fs3.Close()
+        'ファイルを分析
+        Dim foldtemp() = yomi.Split(";")
+        Dim f2toptemp() = foldtemp(0).Split("=")
+        Dim f2lefttemp() = foldtemp(1).Split("=")
+        'Form2の起動
+        Dim f2 As New Form2
+        f2.Owner = Me
+        f2.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        f2.Top = Integer.Parse(f2toptemp(1))
+        f2.Left = Integer.Parse(f2lefttemp(1))
+        ' Parse throws on non-numeric size text, after both files are already written.
+        f2.Width = Integer.Parse(TextBox3.Text)
+        f2.Height = Integer.Parse(TextBox2.Text)
+
+        Dim s4 As String = System.IO.Directory.GetCurrentDirectory
+        ' Absolute path from the current directory, where the files above were written; the page
+        ' finds vbdou.asx beside it.
+        f2.WebBrowser1.Navigate(s4 + "\vbdou.html")
+        f2.Show()
+
+    End Sub
+
+    Private Sub ToolStripLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabel1.Click
+        System.Diagnostics.Process.Start("http://help.example/online.html")
+    End Sub
+End Class
