@@ -1,7 +1,20 @@
 ' Form1 and Form2 read and write vbdou.ini, vbdou2.ini, vbdou.asx and vbdou.html in the current
 ' folder, so every test here runs in one class, one after another.
 Public Class Form1Tests
+    Implements IDisposable
     Private Shared ReadOnly sjis As System.Text.Encoding = System.Text.Encoding.GetEncoding("shift_jis")
+
+    Public Sub New()
+        WriteIni("fold=;kaku=wmv,avi;f1top=100;f1left=100;height=480;width=640")
+    End Sub
+
+    ' Disposing Form1 leaves the players it owns open; disposed later by their finalizers, they
+    ' would write vbdou2.ini wherever the current folder is then.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToArray()
+            f.Dispose()
+        Next
+    End Sub
 
     Private Shared Sub WriteIni(ByVal text As String, Optional ByVal name As String = "vbdou.ini")
         File.WriteAllText(name, text, sjis)
@@ -38,7 +51,6 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub CloseSavesAndNextStartRestores()
-        WriteIni("fold=;kaku=wmv,avi;f1top=100;f1left=100;height=480;width=640")
         Dim f1 As New Form1()
         f1.Show()
         f1.Label1.Text = "/tmp/ビデオ"
@@ -58,7 +70,6 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub PlayWritesPlaylistAndOpensPlayer()
-        WriteIni("fold=;kaku=wmv,avi;f1top=100;f1left=100;height=480;width=640")
         Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(Path.Combine(folder, "sub"))
         Dim wanted = {Path.Combine(folder, "a.wmv"), Path.Combine(folder, "sub", "b.avi"), Path.Combine(folder, "sub", "c.wmv")}
@@ -77,7 +88,6 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub PlayRules()
-        WriteIni("fold=;kaku=wmv,avi;f1top=100;f1left=100;height=480;width=640")
         ' A folder that does not exist: the playlist is empty and the player still opens.
         Using f1 = Play(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()), "wmv")
             Assert.Empty(Entries())
@@ -94,7 +104,6 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ClosingPlayerSavesItsPosition()
-        WriteIni("fold=;kaku=wmv,avi;f1top=100;f1left=100;height=480;width=640")
         Using f1 = Play(Path.GetTempPath(), "none")
             Dim player = f1.OwnedForms(0)
             player.Location = New System.Drawing.Point(33, 44)
