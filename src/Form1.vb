@@ -5,10 +5,12 @@ Public Class Form1
         ' この呼び出しは、Windows フォーム デザイナで必要です。
         InitializeComponent()
         'ファイルの読み込みと閉じる
-        Dim fs As New StreamReader("vbdou.ini", System.Text.Encoding.GetEncoding("shift_jis"))
-        Dim yomi As String
-        yomi = fs.ReadToEnd
-        fs.Close()
+        Dim yomi As String = "fold=;kaku=wmv,avi;f1top=100;f1left=100;height=480;width=640"
+        If File.Exists("vbdou.ini") Then
+            Dim fs As New StreamReader("vbdou.ini", System.Text.Encoding.GetEncoding("shift_jis"))
+            yomi = fs.ReadToEnd
+            fs.Close()
+        End If
         'ファイルを分析
         Dim foldtemp() = yomi.Split(";")
         ' Fields are read by position in the order Dispose writes them; a value holding ";" or "="
@@ -86,10 +88,12 @@ Public Class Form1
         fs2.Write(s2)
         fs2.Close()
         'Form2の読み込みと閉じる
-        Dim fs3 As New StreamReader("vbdou2.ini", System.Text.Encoding.GetEncoding("shift_jis"))
-        Dim yomi As String
-        yomi = fs3.ReadToEnd
-        fs3.Close()
+        Dim yomi As String = "f2top=150;f2left=150"
+        If File.Exists("vbdou2.ini") Then
+            Dim fs3 As New StreamReader("vbdou2.ini", System.Text.Encoding.GetEncoding("shift_jis"))
+            yomi = fs3.ReadToEnd
+            fs3.Close()
+        End If
         'ファイルを分析
         Dim foldtemp() = yomi.Split(";")
         Dim f2toptemp() = foldtemp(0).Split("=")
@@ -100,9 +104,10 @@ Public Class Form1
         f2.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         f2.Top = Integer.Parse(f2toptemp(1))
         f2.Left = Integer.Parse(f2lefttemp(1))
-        ' Parse throws on non-numeric size text, after both files are already written.
-        f2.Width = Integer.Parse(TextBox3.Text)
-        f2.Height = Integer.Parse(TextBox2.Text)
+        ' A size that is not a number leaves the player's own size.
+        Dim sizetemp As Integer
+        If Integer.TryParse(TextBox3.Text, sizetemp) Then f2.Width = sizetemp
+        If Integer.TryParse(TextBox2.Text, sizetemp) Then f2.Height = sizetemp
 
         Dim s4 As String = System.IO.Directory.GetCurrentDirectory
         ' Absolute path from the current directory, where the files above were written; the page

@@ -20,14 +20,13 @@ Public Class Form1Tests
         File.WriteAllText(name, text, sjis)
     End Sub
 
-    Private Shared Function Play(ByVal folder As String, ByVal kaku As String) As Form1
-        WriteIni("f2top=70;f2left=90", "vbdou2.ini")
+    Private Shared Function Play(ByVal folder As String, ByVal kaku As String, Optional ByVal width As String = "400") As Form1
         Dim f1 As New Form1()
         f1.Show()
         f1.Label1.Text = folder
         f1.TextBox1.Text = kaku
         f1.TextBox2.Text = "300"
-        f1.TextBox3.Text = "400"
+        f1.TextBox3.Text = width
         f1.Button2.PerformClick()
         Return f1
     End Function
@@ -46,6 +45,12 @@ Public Class Form1Tests
             Assert.Equal("480", f1.TextBox3.Text)
             Assert.Equal(123, f1.Top)
             Assert.Equal(45, f1.Left)
+        End Using
+        ' Without vbdou.ini the start shows the defaults.
+        File.Delete("vbdou.ini")
+        Using f1 As New Form1()
+            Assert.Equal("wmv,avi", f1.TextBox1.Text)
+            Assert.Equal(100, f1.Top)
         End Using
     End Sub
 
@@ -76,6 +81,7 @@ Public Class Form1Tests
         For Each name In wanted.Concat({Path.Combine(folder, "d.txt")})
             File.WriteAllText(name, "")
         Next
+        WriteIni("f2top=70;f2left=90", "vbdou2.ini")
         Using f1 = Play(folder, "wmv,avi")
             Assert.Equal(wanted.OrderBy(Function(n) n).Select(Function(n) "<entry><Ref href = """ & n & """/></entry>"),
                          Entries().OrderBy(Function(l) l))
@@ -88,8 +94,10 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub PlayRules()
-        ' A folder that does not exist: the playlist is empty and the player still opens.
-        Using f1 = Play(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()), "wmv")
+        ' A folder that does not exist, no vbdou2.ini yet and a width that is not a number: the
+        ' playlist is empty and the player still opens.
+        File.Delete("vbdou2.ini")
+        Using f1 = Play(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()), "wmv", "")
             Assert.Empty(Entries())
             Assert.Single(f1.OwnedForms)
         End Using
