@@ -58,12 +58,12 @@ Public Class Form1
         If Label1.Text.Length = 3 = False Then
             For Each temp In TextBox1.Text.Split(",")
                 Try
-                    ' GetFiles builds the whole list before looping, so an error in any subfolder
-                    ' drops every file of this extension; the Catch lets the next extension run.
-                    For Each file As String In System.IO.Directory.GetFiles(Label1.Text, "*." & temp, System.IO.SearchOption.AllDirectories)
+                    ' A subfolder that cannot be read is skipped; a folder that does not exist drops this
+                    ' extension, and the Catch lets the next extension run.
+                    For Each file As String In FindFiles(Label1.Text, "*." & temp)
                         s = "<entry>"
                         fs.Write(s)
-                        s = "<Ref href = """ & file & """/>"
+                        s = "<Ref href = """ & file.Replace("&", "&amp;") & """/>"
                         fs.Write(s)
                         s = "</entry>" & vbLf
                         fs.Write(s)
@@ -116,6 +116,19 @@ Public Class Form1
         f2.Show()
 
     End Sub
+
+    ' The files under the folder and its subfolders; a subfolder that cannot be read is skipped.
+    Private Function FindFiles(ByVal folder As String, ByVal pattern As String) As List(Of String)
+        Dim found As New List(Of String)(Directory.GetFiles(folder, pattern))
+        For Each subfolder As String In Directory.GetDirectories(folder)
+            Try
+                found.AddRange(FindFiles(subfolder, pattern))
+            Catch ex As UnauthorizedAccessException
+
+            End Try
+        Next
+        Return found
+    End Function
 
     Private Sub ToolStripLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabel1.Click
         System.Diagnostics.Process.Start("http://help.example/online.html")
