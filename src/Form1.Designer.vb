@@ -9,7 +9,10 @@ Partial Class Form1
         'ファイルの書き込みと閉じる
         Dim fs As New StreamWriter("vbdou.ini", False, System.Text.Encoding.GetEncoding("shift_jis"))
         Dim hozon As String
-        hozon = "fold=" & Label1.Text & ";" & "kaku=" & TextBox1.Text & ";" & "f1top=" & Me.Top & ";" & "f1left=" & Me.Left & ";" & "height=" & TextBox2.Text & ";" & "width=" & TextBox3.Text
+        ' Minimized or maximized, the position to keep is the one the form returns to.
+        Dim place As System.Drawing.Rectangle = Me.Bounds
+        If Me.WindowState <> System.Windows.Forms.FormWindowState.Normal Then place = Me.RestoreBounds
+        hozon = "fold=" & Label1.Text & ";" & "kaku=" & TextBox1.Text & ";" & "f1top=" & place.Top & ";" & "f1left=" & place.Left & ";" & "height=" & TextBox2.Text & ";" & "width=" & TextBox3.Text
         fs.Write(hozon)
         fs.Close()
         Try

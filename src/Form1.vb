@@ -12,10 +12,10 @@ Public Class Form1
             fs.Close()
         End If
         'ファイルを分析
-        Dim foldtemp() = yomi.Split(";")
-        ' Fields are read by position in the order Dispose writes them; a value holding ";" or "="
-        ' shifts or cuts them.
-        Dim foldtemp2() = foldtemp(0).Split("=")
+        ' Fields are read in the order Dispose writes them, split only at a ";" before the next key,
+        ' so the folder may hold ";" and "=".
+        Dim foldtemp() = System.Text.RegularExpressions.Regex.Split(yomi, ";(?=(?:kaku|f1top|f1left|height|width)=)")
+        Dim foldtemp2() = foldtemp(0).Split(New Char() {"="c}, 2)
         Dim kakutemp() = foldtemp(1).Split("=")
         Dim f1toptemp() = foldtemp(2).Split("=")
         Dim f1lefttemp() = foldtemp(3).Split("=")

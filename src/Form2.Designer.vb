@@ -8,7 +8,10 @@ Partial Class Form2
         'ファイルの書き込みと閉じる
         Dim fs As New System.IO.StreamWriter("vbdou2.ini", False, System.Text.Encoding.GetEncoding("shift_jis"))
         Dim hozon As String
-        hozon = "f2top=" & Me.Top & ";" & "f2left=" & Me.Left
+        ' Minimized or maximized, the position to keep is the one the form returns to.
+        Dim place As System.Drawing.Rectangle = Me.Bounds
+        If Me.WindowState <> System.Windows.Forms.FormWindowState.Normal Then place = Me.RestoreBounds
+        hozon = "f2top=" & place.Top & ";" & "f2left=" & place.Left
         fs.Write(hozon)
         fs.Close()
         Try

@@ -58,15 +58,15 @@ Public Class Form1Tests
     Public Sub CloseSavesAndNextStartRestores()
         Dim f1 As New Form1()
         f1.Show()
-        f1.Label1.Text = "/tmp/ビデオ"
+        f1.Label1.Text = "/tmp/ビデオ;a=b"
         f1.TextBox1.Text = "mpg"
         f1.TextBox2.Text = "200"
         f1.TextBox3.Text = "320"
         f1.Close()
-        Assert.Equal("fold=/tmp/ビデオ;kaku=mpg;f1top=" & f1.Top & ";f1left=" & f1.Left & ";height=200;width=320",
+        Assert.Equal("fold=/tmp/ビデオ;a=b;kaku=mpg;f1top=" & f1.Top & ";f1left=" & f1.Left & ";height=200;width=320",
                      File.ReadAllText("vbdou.ini", sjis))
         Using f2 As New Form1()
-            Assert.Equal("/tmp/ビデオ", f2.Label1.Text)
+            Assert.Equal("/tmp/ビデオ;a=b", f2.Label1.Text)
             Assert.Equal("mpg", f2.TextBox1.Text)
             Assert.Equal("200", f2.TextBox2.Text)
             Assert.Equal("320", f2.TextBox3.Text)
