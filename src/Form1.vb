@@ -14,15 +14,15 @@ Public Class Form1
         'ファイルを分析
         ' Fields are read in the order Dispose writes them, split only at a ";" before the next key,
         ' so the folder may hold ";" and "=".
-        Dim foldtemp() = System.Text.RegularExpressions.Regex.Split(yomi, ";(?=(?:kaku|f1top|f1left|height|width)=)")
-        Dim foldtemp2() = foldtemp(0).Split(New Char() {"="c}, 2)
-        Dim kakutemp() = foldtemp(1).Split("=")
-        Dim f1toptemp() = foldtemp(2).Split("=")
-        Dim f1lefttemp() = foldtemp(3).Split("=")
-        Dim heighttemp() = foldtemp(4).Split("=")
-        Dim widthtemp() = foldtemp(5).Split("=")
+        Dim initemp() = System.Text.RegularExpressions.Regex.Split(yomi, ";(?=(?:kaku|f1top|f1left|height|width)=)")
+        Dim foldtemp() = initemp(0).Split(New Char() {"="c}, 2)
+        Dim kakutemp() = initemp(1).Split("=")
+        Dim f1toptemp() = initemp(2).Split("=")
+        Dim f1lefttemp() = initemp(3).Split("=")
+        Dim heighttemp() = initemp(4).Split("=")
+        Dim widthtemp() = initemp(5).Split("=")
         'デフォルトの位置を設置
-        Label1.Text = foldtemp2(1)
+        Label1.Text = foldtemp(1)
         TextBox1.Text = kakutemp(1)
         TextBox2.Text = heighttemp(1)
         TextBox3.Text = widthtemp(1)
@@ -56,11 +56,11 @@ Public Class Form1
         ' Parsed as (Length = 3) = False, so a three-character path such as a drive root is not
         ' scanned and the playlist stays empty.
         If Label1.Text.Length = 3 = False Then
-            For Each temp In TextBox1.Text.Split(",")
+            For Each extension In TextBox1.Text.Split(",")
                 Try
                     ' A subfolder that cannot be read is skipped; a folder that does not exist drops this
                     ' extension, and the Catch lets the next extension run.
-                    For Each file As String In FindFiles(Label1.Text, "*." & temp)
+                    For Each file As String In FindFiles(Label1.Text, "*." & extension)
                         s = "<entry>"
                         fs.Write(s)
                         s = "<Ref href = """ & file.Replace("&", "&amp;") & """/>"
@@ -95,9 +95,9 @@ Public Class Form1
             fs3.Close()
         End If
         'ファイルを分析
-        Dim foldtemp() = yomi.Split(";")
-        Dim f2toptemp() = foldtemp(0).Split("=")
-        Dim f2lefttemp() = foldtemp(1).Split("=")
+        Dim initemp() = yomi.Split(";")
+        Dim f2toptemp() = initemp(0).Split("=")
+        Dim f2lefttemp() = initemp(1).Split("=")
         'Form2の起動
         Dim f2 As New Form2
         f2.Owner = Me
