@@ -109,10 +109,9 @@ Public Class Form1
         If Integer.TryParse(TextBox3.Text, sizetemp) Then f2.Width = sizetemp
         If Integer.TryParse(TextBox2.Text, sizetemp) Then f2.Height = sizetemp
 
-        Dim s4 As String = System.IO.Directory.GetCurrentDirectory
         ' Absolute path from the current directory, where the files above were written; the page
         ' finds vbdou.asx beside it.
-        f2.WebBrowser1.Navigate(s4 + "\vbdou.html")
+        f2.WebBrowser1.Navigate(System.IO.Directory.GetCurrentDirectory + "\vbdou.html")
         f2.Show()
 
     End Sub
